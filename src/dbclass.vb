@@ -45,11 +45,12 @@ Public Class dbclass
             myCommand.Parameters.AddWithValue("?", f.txtDesc.Text)
             myConn.Open()
             myCommand.ExecuteNonQuery()
-            myConn.Close()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            myConn.Close()
         End Try
     End Function
 
@@ -60,11 +61,12 @@ Public Class dbclass
             myCommand.Parameters.AddWithValue("?", f.txtProjectname.Text)
             myConn.Open()
             myCommand.ExecuteNonQuery()
-            myConn.Close()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            myConn.Close()
         End Try
     End Function
 
@@ -88,11 +90,12 @@ Public Class dbclass
                 myUpdateCommand = New OleDb.OleDbCommand("Update tbl_track set TimeOut = Time() Where ID = " & myDataRow("ID"), myConn)
                 myConn.Open()
                 myUpdateCommand.ExecuteNonQuery()
-                myConn.Close()
                 Return True
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            myConn.Close()
         End Try
     End Function
 
@@ -124,11 +127,12 @@ Public Class dbclass
             myCommand.Parameters.AddWithValue("?", f.dropProject.Text)
             myConn.Open()
             myCommand.ExecuteNonQuery()
-            myConn.Close()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            myConn.Close()
         End Try
     End Function
 

@@ -38,6 +38,23 @@ Public Class JobTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' Runs a write once while db1.mdb is moved away, so that it fails, then once more with the file
+    ''' back, and gives the second result. The MsgBox that dbclass shows on a failure is closed.
+    ''' </summary>
+    Private Function WriteAfterFailedWrite(ByVal write As Func(Of Boolean)) As Boolean
+        Dim file As String = IO.Path.Combine(Application.StartupPath, "db1.mdb")
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(b) b.Modal).ToList.ForEach(Sub(b) b.Close())
+        closer.Start()
+        IO.File.Move(file, file & ".away")
+        Assert.False(write())
+        IO.File.Delete(file)
+        IO.File.Move(file & ".away", file)
+        WriteAfterFailedWrite = write()
+        closer.Dispose()
+    End Function
+
     Private Function Track() As DataTable
         Return db.doSelect("SELECT * from tbl_track ORDER BY ID").Tables(0)
     End Function
@@ -75,6 +92,7 @@ Public Class JobTests
         Assert.Matches("^\d\d:\d\d:\d\d$", r("TimeIn").ToString)
         Assert.Equal("", r("TimeOut"))
         Assert.True(db.checkDB)
+        Assert.True(WriteAfterFailedWrite(Function() f.timeClass.punchIn(f)))
     End Sub
 
     <Fact>
@@ -94,6 +112,9 @@ Public Class JobTests
         AddProject("Gamma")
         f.getProject()
         Assert.Equal(New Object() {"Gamma"}, f.dropProject.Items.Cast(Of Object).ToArray)
+        Dim add As New TimeTrack.Form2
+        add.txtProjectname.Text = "Delta"
+        Assert.True(WriteAfterFailedWrite(Function() db.addProject(add)))
     End Sub
 
     <Fact>
