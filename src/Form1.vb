@@ -27,9 +27,7 @@ Public Class Form1
         ' Apostrophes are stripped and the text written back to txtDesc, because punchIn is handed
         ' the form rather than the string.
         If s.IndexOf("'") >= 0 Then
-            Dim target As String = "'"
-            Dim replacement As String = ""
-            s = s.Replace(target, replacement)
+            s = s.Replace("'", "")
             txtDesc.Text = s
             ' Clear the description only after punchIn has been given the form.
             timeClass.punchIn(Me)
