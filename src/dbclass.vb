@@ -16,10 +16,8 @@ Public Class dbclass
         Dim myDataTable As New DataTable
         Try
             Dim myAdapter As New OleDb.OleDbDataAdapter
-            Dim myCommand As New OleDb.OleDbCommand
-            Dim myUpdateCommand As New OleDb.OleDbCommand
             ' True when any entry is still clocked in.
-            myCommand = New OleDb.OleDbCommand("Select * from tbl_track where TimeOut = ''", myConn)
+            Dim myCommand As New OleDb.OleDbCommand("Select * from tbl_track where TimeOut = ''", myConn)
             myAdapter.SelectCommand = myCommand
             myAdapter.Fill(myDataTable)
             If myDataTable.Rows.Count = 0 Then
@@ -75,10 +73,8 @@ Public Class dbclass
 
         Try
             Dim myAdapter As New OleDb.OleDbDataAdapter
-            Dim myCommand As New OleDb.OleDbCommand
-            Dim myUpdateCommand As New OleDb.OleDbCommand
             ' An open entry is one whose TimeOut is the empty string that punchIn writes.
-            myCommand = New OleDb.OleDbCommand("Select * from tbl_track where TimeOut = ''", myConn)
+            Dim myCommand As New OleDb.OleDbCommand("Select * from tbl_track where TimeOut = ''", myConn)
             myAdapter.SelectCommand = myCommand
             myAdapter.Fill(myDataTable)
             If myDataTable.Rows.Count = 0 Then
@@ -87,7 +83,7 @@ Public Class dbclass
                 ' Only the first open entry is closed. Any others keep an empty TimeOut, and with
                 ' no ORDER BY the first row is not fixed.
                 Me.myDataRow = myDataTable.Rows(0)
-                myUpdateCommand = New OleDb.OleDbCommand("Update tbl_track set TimeOut = Time() Where ID = " & myDataRow("ID"), myConn)
+                Dim myUpdateCommand As New OleDb.OleDbCommand("Update tbl_track set TimeOut = Time() Where ID = " & myDataRow("ID"), myConn)
                 myConn.Open()
                 myUpdateCommand.ExecuteNonQuery()
                 Return True

@@ -26,9 +26,6 @@ Namespace Global.System.Data.OleDb
         Friend Inner As New Mono.Data.Sqlite.SqliteCommand
         Public ReadOnly Parameters As New OleDbParameterCollection With {.Inner = Inner.Parameters}
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
             ' SQLite's own time() is UTC.
             Inner.CommandText = Text.RegularExpressions.Regex.Replace(sql, "\bTIME\(\)", "time('now', 'localtime')", Text.RegularExpressions.RegexOptions.IgnoreCase)
