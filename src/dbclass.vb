@@ -9,7 +9,6 @@ Public Class dbclass
     Dim myConn As OleDbConnection = New OleDbConnection("PROVIDER=Microsoft.Jet.OLEDB.4.0; Data Source =" & Application.StartupPath & "\db1.mdb")
     Dim myDataRow As DataRow
     Dim myDataSet As DataSet
-    Dim counter As Integer
 
 
     Public Function checkDB() As Boolean
@@ -107,10 +106,9 @@ Public Class dbclass
         Dim command As New OleDbCommand(strSQL, myConn)
         adapter.SelectCommand = command
         Try
-            counter = adapter.Fill(myDataSet)
+            adapter.Fill(myDataSet)
         Catch ex As Exception
             ' A failed query gives back the emptied DataSet rather than an error.
-            counter = 0
         End Try
         Return myDataSet
     End Function
